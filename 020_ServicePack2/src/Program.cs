@@ -1,0 +1,24 @@
+using System;
+
+namespace ServicePack2
+{
+  class Program
+  {
+    static void Main(string[] args)
+    {
+      string specialPackVersion = System.Environment.OSVersion.ServicePack;
+
+      // OSVersion.ServicePack is empty, not null, when no service pack is installed, so only the
+      // empty string is tested.
+      if( specialPackVersion != "" )
+      {
+        Console.WriteLine("Installiertes Service Pack: {0}", specialPackVersion);
+      }
+      else
+      {
+        Console.Write("Bitte prüfen Sie, ob ein Service Pack verfügbar ist!");
+      }
+      
+    }
+  }
+}

@@ -1,0 +1,40 @@
+using System;
+using System.Collections;
+
+namespace KreiseSortieren
+{
+    public struct Kreis
+    {
+        public double XWert;
+        public double YWert;
+        public double Radius;
+        public Kreis(double x, double y, double r)
+        {
+            XWert = x;
+            YWert = y;
+            Radius = r;
+        }
+    }
+
+    internal static class Module1
+    {
+        [STAThread]
+        public static void Main()
+        {
+            // Start Aufgabenteil D
+            ArrayList meineKreisListe = new ArrayList();
+            // Radii 1, 3, 2 are added out of order, so the printout shows insertion order 1, 3, 2.
+            meineKreisListe.Add(new Kreis(0, 0, 1));
+            meineKreisListe.Add(new Kreis(0, 0, 3));
+            meineKreisListe.Add(new Kreis(0, 0, 2));
+            Console.WriteLine("Vor der Sortierng:");
+            foreach (object eintrag in meineKreisListe)
+            {
+                // ArrayList stores each Kreis boxed as object, so it must be unboxed with a cast;
+                // a null entry falls back to default(Kreis), radius 0.
+                Kreis x = eintrag == null ? default(Kreis) : (Kreis)eintrag;
+                Console.WriteLine("    Radius = {0}", x.Radius);
+            }
+        }
+    }
+}
