@@ -8,8 +8,8 @@ namespace MetricsConverter
         {
             int inches = 12 * feet + inch;
 
-            // The cast truncates: 5 ft 10 in is 70 in, 177.8, so 177 cm.
-            cm = (int) (2.54 * inches);
+            // Rounds to the nearest centimetre: 5 ft 10 in is 70 in, 177.8, so 178 cm.
+            cm = (int) Math.Round(2.54 * inches);
         }
 
         public static void CmToFeetInch(out int feet, out int inch, int cm)
