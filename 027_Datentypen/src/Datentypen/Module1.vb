@@ -59,7 +59,7 @@ Module Module1
         ' eigene Datentypen zu definieren. In diesem Buch
         ' werden nun jene Datentypen vorgestellt, die
         ' beim .NET-Framework "mitgeliefert" werden.
-
+        AnalyzeAllTypes()
 
     End Sub
 
