@@ -13,14 +13,17 @@ namespace Stubs
 
         static int Quersumme(long eingabe)
         {
-            // Fixed result regardless of eingabe; the input is ignored, so every run prints 15.
-            return 15;
+            // Adds the decimal digits one by one: 2049 gives 15.
+            int summe = 0;
+            for (; eingabe != 0; eingabe /= 10)
+                summe += (int)Math.Abs(eingabe % 10);
+            return summe;
         }
         
         static long LeseLongwert(string p)
         {
-            // The prompt p is never shown and nothing is read; always returns 2049.
-            return 2049;
+            Console.Write(p);
+            return long.Parse(Console.ReadLine());
         }
     }
 }

@@ -27,14 +27,13 @@ namespace Primfaktoren
         }
 
         /// <summary>
-        /// The loop keeps running after a divisor is found, so every divisor of zahl and of each
-        /// quotient is added, with repeats. For 12 the list becomes 2 2 3 3 2 4 6. Values below 3,
-        /// and primes, add nothing.
+        /// The smallest divisor found is prime; the quotient is searched further, so 12 gives
+        /// 2 2 3 and a prime gives itself. Values below 2 add nothing.
         /// </summary>
         static void SucheTeiler(int zahl, ref ArrayList teiler)
         {
             // Find factors and store them
-            for (int i = 2; i < zahl; i++)
+            for (int i = 2; i <= zahl; i++)
             {
                 if (zahl % i == 0)
                 {
@@ -43,6 +42,7 @@ namespace Primfaktoren
 
                     // Search the quotient for further factors
                     SucheTeiler(zahl / i, ref teiler);
+                    break;
                 }
             }
         }

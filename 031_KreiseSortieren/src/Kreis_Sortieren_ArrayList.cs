@@ -3,7 +3,7 @@ using System.Collections;
 
 namespace KreiseSortieren
 {
-    public struct Kreis
+    public struct Kreis : IComparable
     {
         public double XWert;
         public double YWert;
@@ -13,6 +13,11 @@ namespace KreiseSortieren
             XWert = x;
             YWert = y;
             Radius = r;
+        }
+        public int CompareTo(Object obj)
+        {
+            // Only the radius decides the order.
+            return Radius.CompareTo(((Kreis)obj).Radius);
         }
     }
 

@@ -19,14 +19,14 @@ namespace BodyMassIndex
 
             // Ausgabe
             Console.WriteLine("Ihr BMI beträgt: {0}", bmi);
-            // A BMI of 20 or below gets no rating line.
+            // A BMI of 25 or more gets no rating line.
             if (bmi > 20)
             {
                 if (bmi < 25)
                     Console.WriteLine("Ihr BMI liegt im idealen Bereich!");
-                else
-                    Console.WriteLine("Sie können ruhig noch etwas zunehmen.");
             }
+            else
+                Console.WriteLine("Sie können ruhig noch etwas zunehmen.");
         }
     }
 }

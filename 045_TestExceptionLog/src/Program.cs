@@ -9,7 +9,7 @@ namespace TestExceptionLog
         static void Main(string[] args)
         {
             Logger l = new Logger();
-            l.LogLevel = LoggingLevel.WARN;
+            l.LogLevel = LoggingLevel.Medium;
             try
             {
                 // FileMode.Open throws when the file is missing, so this line always ends up in
