@@ -124,7 +124,7 @@ Partial Class TestFilterBox
         Me.FilterTextBox5.BeepFrequency = 0
         Me.FilterTextBox5.BeepOnError = False
         Me.FilterTextBox5.CustomFilter = "as4)qlöQC"
-        Me.FilterTextBox5.FilterMode = FilterTextBox.FilterModus.CUSTOM
+        Me.FilterTextBox5.FilterMode = FilterTextBox.FilterMode.CustomFilter
         Me.FilterTextBox5.Location = New System.Drawing.Point(145, 176)
         Me.FilterTextBox5.Name = "FilterTextBox5"
         Me.FilterTextBox5.Size = New System.Drawing.Size(204, 20)
@@ -137,7 +137,7 @@ Partial Class TestFilterBox
         Me.FilterTextBox4.BeepFrequency = 0
         Me.FilterTextBox4.BeepOnError = False
         Me.FilterTextBox4.CustomFilter = Nothing
-        Me.FilterTextBox4.FilterMode = FilterTextBox.FilterModus.LETTERSONLY
+        Me.FilterTextBox4.FilterMode = FilterTextBox.FilterMode.LettersOnly
         Me.FilterTextBox4.Location = New System.Drawing.Point(145, 136)
         Me.FilterTextBox4.Name = "FilterTextBox4"
         Me.FilterTextBox4.Size = New System.Drawing.Size(204, 20)
@@ -150,7 +150,7 @@ Partial Class TestFilterBox
         Me.FilterTextBox3.BeepFrequency = 0
         Me.FilterTextBox3.BeepOnError = False
         Me.FilterTextBox3.CustomFilter = Nothing
-        Me.FilterTextBox3.FilterMode = FilterTextBox.FilterModus.NUMERIC_HEXADECIMAL
+        Me.FilterTextBox3.FilterMode = FilterTextBox.FilterMode.NumericHexadecimal
         Me.FilterTextBox3.Location = New System.Drawing.Point(145, 97)
         Me.FilterTextBox3.Name = "FilterTextBox3"
         Me.FilterTextBox3.Size = New System.Drawing.Size(204, 20)
@@ -163,7 +163,7 @@ Partial Class TestFilterBox
         Me.FilterTextBox2.BeepFrequency = 3000
         Me.FilterTextBox2.BeepOnError = True
         Me.FilterTextBox2.CustomFilter = Nothing
-        Me.FilterTextBox2.FilterMode = FilterTextBox.FilterModus.NUMERIC_DECIMAL
+        Me.FilterTextBox2.FilterMode = FilterTextBox.FilterMode.NumericDecimal
         Me.FilterTextBox2.Location = New System.Drawing.Point(145, 56)
         Me.FilterTextBox2.Name = "FilterTextBox2"
         Me.FilterTextBox2.Size = New System.Drawing.Size(204, 20)
@@ -176,7 +176,7 @@ Partial Class TestFilterBox
         Me.FilterTextBox1.BeepFrequency = 0
         Me.FilterTextBox1.BeepOnError = False
         Me.FilterTextBox1.CustomFilter = Nothing
-        Me.FilterTextBox1.FilterMode = FilterTextBox.FilterModus.NUMERIC_BINARY
+        Me.FilterTextBox1.FilterMode = FilterTextBox.FilterMode.NumericBinary
         Me.FilterTextBox1.Location = New System.Drawing.Point(145, 18)
         Me.FilterTextBox1.Name = "FilterTextBox1"
         Me.FilterTextBox1.Size = New System.Drawing.Size(204, 20)
