@@ -6,9 +6,9 @@ namespace Schnittstelle
     {
         private readonly DateTime created = DateTime.Now;
 
-        public double XWert { get; private set; }
-        public double YWert { get; private set; }
-        public double Radius { get; private set; }
+        public double XWert;
+        public double YWert;
+        public double Radius;
 
         public Kreis(double x, double y, double r)
         {

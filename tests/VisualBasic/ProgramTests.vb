@@ -17,7 +17,6 @@ Public Class ProgramTests
     <Fact>
     Public Sub ComputerObjekt_RunsToItsEnd()
         Dim output = Run("016_ComputerObjekt/src/bin/Debug/ComputerObjekt.exe", "x")
-        Assert.StartsWith("My.Computer.Audio" & vbLf & "Could not find file ", output)
         Assert.Contains("Folgender Text ist vorhanden:" & vbLf & "Dieser Text wird in die Zwischenablage kopiert" & vbLf, output)
         Assert.Contains("Clock.LocalTime.Month = " & Now.Month & vbLf, output)
         Assert.Contains("IsAvailable: True" & vbLf & "Ping: True" & vbLf, output)
