@@ -25,17 +25,6 @@ public class MendedProgramTests
     }
 
     [Theory]
-    [InlineData("12", "2 2 3")]
-    [InlineData("7", "7")]
-    public void Primfaktoren_021(string zahl, string teiler) =>
-        Assert.EndsWith("Die Teiler von " + zahl + " lauten: " + teiler + "\n", Prog.Run("021_Primfaktoren/src/bin/Debug/Primfaktoren.exe", zahl + "\n"));
-
-    [Fact]
-    public void KreiseSortieren_031_SortsByRadius() =>
-        Assert.Equal("Vor der Sortierung:\n   Radius = 1\n   Radius = 3\n   Radius = 2\nNach der Sortierung:\n   Radius = 1\n   Radius = 2\n   Radius = 3\n",
-            Prog.Run("031_KreiseSortieren/src/bin/Debug/KreiseSortieren.exe"));
-
-    [Theory]
     [InlineData("60", "Ihr BMI beträgt: 18.51852\nSie können ruhig noch etwas zunehmen.\n")]
     [InlineData("70", "Ihr BMI beträgt: 21.60494\nIhr BMI liegt im idealen Bereich!\n")]
     [InlineData("90", "Ihr BMI beträgt: 27.77778\n")]

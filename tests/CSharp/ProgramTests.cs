@@ -147,10 +147,12 @@ public class ProgramTests
     public void Ueberladen_BothOverloads() =>
         Assert.Equal("0.9a\nVersion: 0.9a\n", Prog.Run("037_berladen/src/bin/Debug/berladen.exe"));
 
-    [Fact]
-    public void KreiseSortieren_SortsByRadius() =>
+    [Theory]
+    [InlineData("031_KreiseSortieren/src/bin/Debug/KreiseSortieren.exe")]
+    [InlineData("038_KreiseSortieren/src/bin/Debug/KreiseSortieren.exe")]
+    public void KreiseSortieren_SortsByRadius(string exe) =>
         Assert.Equal("Vor der Sortierung:\n   Radius = 1\n   Radius = 3\n   Radius = 2\nNach der Sortierung:\n   Radius = 1\n   Radius = 2\n   Radius = 3\n",
-            Prog.Run("038_KreiseSortieren/src/bin/Debug/KreiseSortieren.exe"));
+            Prog.Run(exe));
 
     [Fact]
     public void Suchen_MarksTheMatchOrReportsNone()
@@ -234,8 +236,10 @@ public class ProgramTests
     }
 
     [Theory]
-    [InlineData("12", "2 2 3")]
-    [InlineData("7", "7")]
-    public void Primfaktoren_061(string zahl, string teiler) =>
-        Assert.EndsWith("Die Teiler von " + zahl + " lauten: " + teiler + "\n", Prog.Run("061_Primfaktoren/src/bin/Debug/Primfaktoren.exe", zahl + "\n"));
+    [InlineData("021", "12", "2 2 3")]
+    [InlineData("021", "7", "7")]
+    [InlineData("061", "12", "2 2 3")]
+    [InlineData("061", "7", "7")]
+    public void Primfaktoren(string part, string zahl, string teiler) =>
+        Assert.EndsWith("Die Teiler von " + zahl + " lauten: " + teiler + "\n", Prog.Run(part + "_Primfaktoren/src/bin/Debug/Primfaktoren.exe", zahl + "\n"));
 }
