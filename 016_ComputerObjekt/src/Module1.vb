@@ -86,7 +86,7 @@ Module Module1
         Console.WriteLine("OSFullName: " & info.OSFullName)
         Console.WriteLine("OSPlatform: " & info.OSPlatform)
         Console.WriteLine("OSVersion: " & info.OSVersion)
-        If IsNothing(Environment.OSVersion.ServicePack) Then
+        If String.IsNullOrEmpty(Environment.OSVersion.ServicePack) Then
             Console.WriteLine("Kein Service Pack installiert")
         Else
             Console.WriteLine("Installiertes Service Pack: {0}", Environment.OSVersion.ServicePack)

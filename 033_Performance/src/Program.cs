@@ -9,9 +9,9 @@ namespace Performance
             int start;
             int z = 0;
             long summe = 0;
-            // Spins until the millisecond reads exactly zero; a coarse clock can skip zero, so
-            // this wait may run longer than a second.
-            do { } while ((DateTime.Now).Millisecond != 0);
+            // Spins until the next second begins, which a coarse clock cannot skip.
+            start = DateTime.Now.Second;
+            do { } while ((DateTime.Now).Second == start);
             start = DateTime.Now.Second;
             // Counts until the seconds value changes, giving roughly one second of work.
             while ((DateTime.Now.Second) == start)

@@ -42,14 +42,14 @@ Partial Class NameControl
         Me.txtFirstName.Location = New System.Drawing.Point(18, 46)
         Me.txtFirstName.Name = "txtFirstName"
         Me.txtFirstName.Size = New System.Drawing.Size(121, 20)
-        Me.txtFirstName.TabIndex = 2
+        Me.txtFirstName.TabIndex = 1
         '
         'txtInitial
         '
         Me.txtInitial.Location = New System.Drawing.Point(146, 46)
         Me.txtInitial.Name = "txtInitial"
         Me.txtInitial.Size = New System.Drawing.Size(29, 20)
-        Me.txtInitial.TabIndex = 1
+        Me.txtInitial.TabIndex = 2
         '
         'txtLastName
         '

@@ -27,7 +27,7 @@ namespace Extrahieren
                 {
                     zahlen.Add(int.Parse(Eingabewert));
                 }
-                catch (FormatException)
+                catch (Exception ex) when (ex is FormatException || ex is OverflowException)
                 {
                     Console.WriteLine("Ungültige Eingabe wird ignoriert!\n");
                 }

@@ -229,7 +229,7 @@ public class ProgramTests
     [Fact]
     public void Extrahieren_GrowsIgnoresAndTrims()
     {
-        string output = Prog.Run("060_Extrahieren/src/bin/Debug/Extrahieren.exe", "5\nfünf\n6\n7\n\n");
+        string output = Prog.Run("060_Extrahieren/src/bin/Debug/Extrahieren.exe", "5\nfünf\n99999999999\n6\n7\n\n");
         Assert.Contains("Ungültige Eingabe wird ignoriert!\n\nInhalt des Arrays   : 5 \n", output);
         Assert.Contains("Inhalt des Arrays   : 5 6 7 \nKapazität des Arrays: 4 Elemente\nAnzahl der Elemente : 3\n", output);
         Assert.EndsWith("TrimToSize durchgeführt. Neue Kapazität des Arrays: 3 Elemente\n\n", output);

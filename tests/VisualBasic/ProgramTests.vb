@@ -124,6 +124,7 @@ Public Class ProgramTests
     <InlineData("7 % 2", "Fehler: ungültiger Operator!")>
     <InlineData("7/2", "Ungültige Eingabe.")>
     <InlineData("7 / 2 1", "Ungültige Eingabe.")>
+    <InlineData("7 + 99999999999", "Ungültige Eingabe.")>
     Public Sub Rechner3_Tasks(input As String, expected As String)
         Assert.Equal("Geben Sie eine Aufgabe ein: " & expected & vbLf, Run("055_My/src/bin/Debug/App.exe", input & vbLf))
     End Sub

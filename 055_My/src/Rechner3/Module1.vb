@@ -18,12 +18,10 @@ Module Module1
         ' three parts but "3+4" into one.
         temp = calcLine.Split(seperator, StringSplitOptions.RemoveEmptyEntries)
 
-        If temp.Length <> 3 Then
+        If temp.Length <> 3 OrElse Not Integer.TryParse(temp(0), num1) OrElse Not Integer.TryParse(temp(2), num2) Then
             Console.WriteLine("Ungültige Eingabe.")
         Else
-            num1 = Integer.Parse(temp(0))
             operatorString = temp(1)
-            num2 = Integer.Parse(temp(2))
 
             Select Case operatorString
                 Case "+"
