@@ -1,5 +1,7 @@
 using System;
 using System.Reflection;
+using System.Runtime.InteropServices;
+using System.Threading;
 using System.Windows.Forms;
 using FilterTextBox;
 using Xunit;
@@ -7,6 +9,18 @@ using Xunit;
 public class FilterTextBoxTests
 {
     static readonly MethodInfo WndProc = typeof(TextBox).GetMethod("WndProc", BindingFlags.NonPublic | BindingFlags.Instance);
+
+    [DllImport("libX11")]
+    static extern IntPtr XOpenDisplay(IntPtr name);
+
+    /// <summary>
+    /// Xvfb resets when its last client leaves, as the other test project's host does, and a display opened
+    /// meanwhile fails: wait for a connection of this host's own, kept to its end, before the controls open theirs.
+    /// </summary>
+    static FilterTextBoxTests()
+    {
+        for (int i = 0; i < 50 && XOpenDisplay(IntPtr.Zero) == IntPtr.Zero; i++) Thread.Sleep(100);
+    }
 
     /// <summary>Types each character as a WM_CHAR message through the control's own key handling.</summary>
     public static string Type(TextBox box, string keys)
