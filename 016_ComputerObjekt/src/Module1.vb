@@ -131,10 +131,11 @@ Module Module1
             Console.WriteLine("Ping: " & network.Ping("www.pingziel.example"))
         End If
 
-        ' Upload and download share one handler, so a failed upload skips the download.
+        ' Upload and download share one handler, so a failed upload skips the download. The
+        ' download overwrites the uploaded file, with the default timeout of 100 seconds.
         Try
             My.Computer.Network.UploadFile("c:\datei.txt", "http://www.zielserver.com/upload.aspx")
-            My.Computer.Network.DownloadFile("http://www.zielserver.com/downloads/datei.txt", "C:\datei.txt")
+            My.Computer.Network.DownloadFile("http://www.zielserver.com/downloads/datei.txt", "C:\datei.txt", "", "", False, 100000, True)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try

@@ -15,9 +15,12 @@ namespace Kreisfläche
             // condition ends the program.
             do
             {
-                // Wert einlesen
+                // Wert einlesen: an empty or non-numeric line is asked for again, and the end of the
+                // input counts as 0.
                 Console.Write("Durchmesser (cm): ");
-                durchmesser = float.Parse(Console.ReadLine());
+                string eingabe;
+                while (!float.TryParse(eingabe = Console.ReadLine(), out durchmesser) && eingabe != null)
+                    Console.Write("Ungültige Eingabe. Durchmesser (cm): ");
 
                 // Die Fläche berechnen
                 double flaeche = durchmesser * durchmesser * Math.PI / 4;
