@@ -6,7 +6,7 @@ Module Module1
     Sub Main()
         Dim s As String
         Dim sPhysMem_frei As String
-        Dim sPortMem As String
+        Dim sPhysMem As String
         Dim sVirtMem_frei As String
         Dim sVirtMem As String
         Dim iTmp As Integer
@@ -16,7 +16,7 @@ Module Module1
 
         ' Dividing the ULong byte count gives a Double; #,##0 rounds it to whole kilobytes, e.g.
         ' 8589934592 bytes gives "8,388,608", with the current culture's separator.
-        sPortMem = String.Format("{0:#,##0}", ms.TotalPhysicalMemory / 1024)
+        sPhysMem = String.Format("{0:#,##0}", ms.TotalPhysicalMemory / 1024)
         sPhysMem_frei = String.Format("{0:#,##0}", ms.AvailablePhysicalMemory / 1024)
         sVirtMem = String.Format("{0:#,##0}", ms.TotalVirtualMemory / 1024)
         sVirtMem_frei = String.Format("{0:#,##0}", ms.AvailableVirtualMemory / 1024)
@@ -24,10 +24,10 @@ Module Module1
         ms = Nothing
 
         'Prüfen wie viele Stellen benötigt werden
-        If sPortMem.Length > sVirtMem.Length Then
+        If sPhysMem.Length > sVirtMem.Length Then
             ' The longer total sets the width so both totals right-align; free values stay
             ' unpadded.
-            iTmp = sPortMem.Length
+            iTmp = sPhysMem.Length
         Else
             iTmp = sVirtMem.Length
         End If
@@ -36,7 +36,7 @@ Module Module1
         s = "Aktueller Speicherstatus (in KByte):" & vbNewLine & vbNewLine
 
         'physikalischer Speicher
-        s &= "   physikalisch: " & sPortMem.PadLeft(iTmp)
+        s &= "   physikalisch: " & sPhysMem.PadLeft(iTmp)
         s &= " (" & sPhysMem_frei & " frei)" & vbNewLine
 
         'virtueller Speicher

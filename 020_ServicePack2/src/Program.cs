@@ -6,13 +6,13 @@ namespace ServicePack2
   {
     static void Main(string[] args)
     {
-      string specialPackVersion = System.Environment.OSVersion.ServicePack;
+      string servicePackVersion = System.Environment.OSVersion.ServicePack;
 
       // OSVersion.ServicePack is empty, not null, when no service pack is installed, so only the
       // empty string is tested.
-      if( specialPackVersion != "" )
+      if( servicePackVersion != "" )
       {
-        Console.WriteLine("Installiertes Service Pack: {0}", specialPackVersion);
+        Console.WriteLine("Installiertes Service Pack: {0}", servicePackVersion);
       }
       else
       {

@@ -12,31 +12,31 @@ namespace Metrics
                 double result;
 
                 // celsius sample
-				double _celsius_1 = 24.5;  
-                Console.WriteLine("in (Celsius): {0}", _celsius_1);
+				double celsius = 24.5;  
+                Console.WriteLine("in (Celsius): {0}", celsius);
                 
 
-                result = MetricsConverter.Temperature.CelsiusToFahrenheit(_celsius_1);
+                result = MetricsConverter.Temperature.CelsiusToFahrenheit(celsius);
                 Console.WriteLine("out (Fahrenheit): {0}", result);
-				result = MetricsConverter.Temperature.CelsiusToKelvin(_celsius_1);
+				result = MetricsConverter.Temperature.CelsiusToKelvin(celsius);
                 Console.WriteLine("out (Kelvin): {0}", result);
                 Console.WriteLine();
 
                 // kelvin sample
-                double _kelvin_1 = 301.4;
-                Console.WriteLine("in (Kelvin): {0}", _kelvin_1);
-                result = MetricsConverter.Temperature.KelvinToFahrenheit(_kelvin_1);
+                double kelvin = 301.4;
+                Console.WriteLine("in (Kelvin): {0}", kelvin);
+                result = MetricsConverter.Temperature.KelvinToFahrenheit(kelvin);
                 Console.WriteLine("out (Fahrenheit): {0}", result);
-				result = MetricsConverter.Temperature.KelvinToCelsius(_kelvin_1);
+				result = MetricsConverter.Temperature.KelvinToCelsius(kelvin);
                 Console.WriteLine("out (Celsius): {0}", result);
                 Console.WriteLine();
 
 				// fahrenheit sample
-                double _fahrenheit_1 = 82.9;
-                Console.WriteLine("in (Fahrenheit): {0}", _fahrenheit_1);
-                result = MetricsConverter.Temperature.FahrenheitToCelsius(_fahrenheit_1);
+                double fahrenheit = 82.9;
+                Console.WriteLine("in (Fahrenheit): {0}", fahrenheit);
+                result = MetricsConverter.Temperature.FahrenheitToCelsius(fahrenheit);
                 Console.WriteLine("out (Celsius): {0}", result);
-				result = MetricsConverter.Temperature.FahrenheitToKelvin(_fahrenheit_1);
+				result = MetricsConverter.Temperature.FahrenheitToKelvin(fahrenheit);
                 Console.WriteLine("out (Kelvin): {0}", result);
                 
 				// Werte auslesen:

@@ -4,24 +4,24 @@ Module Module1
 
         Dim calcLine As String
         Dim operatorString As String
-        Dim temp() As String
+        Dim parts() As String
         Dim result As String
         Dim num1 As Integer
         Dim num2 As Integer
-        Dim seperator() As Char
-        seperator = {" "c}
+        Dim separator() As Char
+        separator = {" "c}
 
         Console.Write("Geben Sie eine Aufgabe ein: ")
         calcLine = Console.ReadLine()
 
         ' Parts need spaces between them; repeated spaces are dropped, so "3  +  4" splits into
         ' three parts but "3+4" into one.
-        temp = calcLine.Split(seperator, StringSplitOptions.RemoveEmptyEntries)
+        parts = calcLine.Split(separator, StringSplitOptions.RemoveEmptyEntries)
 
-        If temp.Length <> 3 OrElse Not Integer.TryParse(temp(0), num1) OrElse Not Integer.TryParse(temp(2), num2) Then
+        If parts.Length <> 3 OrElse Not Integer.TryParse(parts(0), num1) OrElse Not Integer.TryParse(parts(2), num2) Then
             Console.WriteLine("Ungültige Eingabe.")
         Else
-            operatorString = temp(1)
+            operatorString = parts(1)
 
             Select Case operatorString
                 Case "+"

@@ -8,10 +8,10 @@ namespace Rechner3
         {
             String eingabe;
             char[] trennzeichen = { ' ' };
-            String[] loesung;
+            String[] teile;
             int a;
             int b;
-            String operant;
+            String operatorZeichen;
             String ergebnis;
 
             Console.Write("Geben Sie eine Aufgabe ein: ");
@@ -19,20 +19,20 @@ namespace Rechner3
             eingabe = Console.ReadLine();
             // ReadLine returns null at end of input, so null is treated as an empty line and fails
             // the length check.
-            loesung = (eingabe ?? String.Empty).Split(trennzeichen, StringSplitOptions.RemoveEmptyEntries);
+            teile = (eingabe ?? String.Empty).Split(trennzeichen, StringSplitOptions.RemoveEmptyEntries);
 
             // Input must be exactly three space-separated tokens with whole numbers first and
             // last, e.g. "7 / 2"; "7/2" or "7 / 2 1" are rejected.
-            if (loesung.Length != 3 || !int.TryParse(loesung[0], out a) || !int.TryParse(loesung[2], out b))
+            if (teile.Length != 3 || !int.TryParse(teile[0], out a) || !int.TryParse(teile[2], out b))
             {
                 Console.WriteLine("Ungültige Eingabe.");
             }
             else
             {
-                operant = loesung[1];
+                operatorZeichen = teile[1];
 
                 
-                switch(operant){
+                switch(operatorZeichen){
                      case "+":
                         ergebnis = "Ergebnis: " + (a + b);
                         break;
