@@ -33,11 +33,8 @@ namespace KreiseSortieren
             meineKreisListe.Add(new Kreis(0, 0, 3));
             meineKreisListe.Add(new Kreis(0, 0, 2));
             Console.WriteLine("Vor der Sortierng:");
-            foreach (object eintrag in meineKreisListe)
+            foreach (Kreis x in meineKreisListe)
             {
-                // ArrayList stores each Kreis boxed as object, so it must be unboxed with a cast;
-                // a null entry falls back to default(Kreis), radius 0.
-                Kreis x = eintrag == null ? default(Kreis) : (Kreis)eintrag;
                 Console.WriteLine("    Radius = {0}", x.Radius);
             }
         }

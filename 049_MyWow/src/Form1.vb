@@ -114,10 +114,8 @@ Public Class Form1
 
    Private Sub createDirectoriesLabelText()
       Dim SpecialDirectoriesText As StringBuilder = New StringBuilder()
-      Dim principal As Object
 
       With SpecialDirectoriesText
-         principal = My.User.CurrentPrincipal
          .Append("AllUsersApplicationData = ")
          .Append(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData)
          .Append(Environment.NewLine)
